@@ -1025,6 +1025,9 @@ Public Class Form1
         'Remove the current tab
         If TabControl1.TabPages.Count <> 1 Then
 
+            ' The focus leaves the tab's box first: under Mono, removing the tab that holds the focus
+            ' throws while the selection is moved.
+            TabControl1.Focus()
             TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex)
             TabControl1.SelectTab(TabControl1.TabPages.Count - 1)
 
@@ -1034,9 +1037,28 @@ Public Class Form1
 
     Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
 
+        'Start printing from the first character
+        checkPrint = 0
+
     End Sub
     
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+
+        Dim charsOnPage As Integer
+        Dim linesOnPage As Integer
+        Dim remaining As String = RTB.Text.Substring(checkPrint)
+
+        ' Lay out in points, the one unit that Mono's printer surface draws true; the margins come in
+        ' hundredths of an inch.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim area As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+
+        ' Draw what fits inside the margins, then carry on from the first character that did not.
+        e.Graphics.MeasureString(remaining, RTB.Font, area.Size, StringFormat.GenericTypographic, charsOnPage, linesOnPage)
+        e.Graphics.DrawString(remaining, RTB.Font, Brushes.Black, area, StringFormat.GenericTypographic)
+
+        checkPrint += charsOnPage
+        e.HasMorePages = checkPrint < RTB.Text.Length
 
     End Sub
 

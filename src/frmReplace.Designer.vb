@@ -1,0 +1,80 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmReplace
+    Inherits frmFind
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ReplaceLabel = New System.Windows.Forms.Label()
+        Me.ReplaceTextBox = New System.Windows.Forms.TextBox()
+        Me.ReplaceButton = New System.Windows.Forms.Button()
+        Me.ReplaceAllButton = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'ReplaceLabel
+        '
+        Me.ReplaceLabel.AutoSize = True
+        Me.ReplaceLabel.Location = New System.Drawing.Point(12, 44)
+        Me.ReplaceLabel.Name = "ReplaceLabel"
+        Me.ReplaceLabel.TabIndex = 2
+        Me.ReplaceLabel.Text = "Replace with:"
+        '
+        'ReplaceTextBox
+        '
+        Me.ReplaceTextBox.Location = New System.Drawing.Point(95, 41)
+        Me.ReplaceTextBox.Name = "ReplaceTextBox"
+        Me.ReplaceTextBox.Size = New System.Drawing.Size(180, 20)
+        Me.ReplaceTextBox.TabIndex = 3
+        '
+        'ReplaceButton
+        '
+        Me.ReplaceButton.Location = New System.Drawing.Point(285, 39)
+        Me.ReplaceButton.Name = "ReplaceButton"
+        Me.ReplaceButton.Size = New System.Drawing.Size(90, 23)
+        Me.ReplaceButton.TabIndex = 5
+        Me.ReplaceButton.Text = "Replace"
+        '
+        'ReplaceAllButton
+        '
+        Me.ReplaceAllButton.Location = New System.Drawing.Point(285, 68)
+        Me.ReplaceAllButton.Name = "ReplaceAllButton"
+        Me.ReplaceAllButton.Size = New System.Drawing.Size(90, 23)
+        Me.ReplaceAllButton.TabIndex = 6
+        Me.ReplaceAllButton.Text = "Replace All"
+        '
+        'frmReplace
+        '
+        Me.ClientSize = New System.Drawing.Size(387, 103)
+        Me.Controls.Add(Me.ReplaceLabel)
+        Me.Controls.Add(Me.ReplaceTextBox)
+        Me.Controls.Add(Me.ReplaceButton)
+        Me.Controls.Add(Me.ReplaceAllButton)
+        Me.Name = "frmReplace"
+        Me.Text = "Find and Replace"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ReplaceLabel As System.Windows.Forms.Label
+    Friend WithEvents ReplaceTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ReplaceButton As System.Windows.Forms.Button
+    Friend WithEvents ReplaceAllButton As System.Windows.Forms.Button
+
+End Class
