@@ -1,18 +1,18 @@
 Public Class PrintTests
     Inherits InNewTab
 
-    ''' <summary>An untitled document is saved first, then Form2 previews it.</summary>
-    Private Function Preview() As VeldaZa.Form2
+    ''' <summary>Pages of text in an untitled tab: the button saves them first, then opens Form2.</summary>
+    Private Function OpenForm2(button As String, message As String) As VeldaZa.Form2
         Type(Ui.Pages())
         Dim said As New List(Of String)
-        Click("previewRibbonButton2", Press("OK", said), FileName(NewPath("pages.txt")))
-        Assert.Equal({"File must be saved prior to print preview"}, said)
+        Click(button, Press("OK", said), FileName(NewPath("pages.txt")))
+        Assert.Equal({message}, said)
         Return OpenForm(Of VeldaZa.Form2)()
     End Function
 
     <Fact>
     Sub PreviewShowsEveryPage()
-        Dim form2 As VeldaZa.Form2 = Preview()
+        Dim form2 As VeldaZa.Form2 = OpenForm2("previewRibbonButton2", "File must be saved prior to print preview")
         Dim lastPage As Integer = [Get](Function()
                                             form2.PrintPreviewControl1.Refresh()
                                             ' StartPage stops at the last page there is.
@@ -39,7 +39,7 @@ Public Class PrintTests
     Sub PrintWritesTheTextToThePrinter()
         Dim printed As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim before As String() = If(Directory.Exists(printed), Directory.GetFiles(printed), {})
-        Dim form2 As VeldaZa.Form2 = Preview()
+        Dim form2 As VeldaZa.Form2 = OpenForm2("printRibbonButton2", "File must be saved prior to printing")
         [Do](AddressOf form2.PrintButton.PerformClick, Press("OK"))
         Dim pdf As String = WaitFor(Function() If(Directory.Exists(printed), Directory.GetFiles(printed).Except(before).FirstOrDefault(), Nothing), "the printed PDF")
         Dim text As String = WaitFor(Function() PdfText(pdf), "the PDF to be written")

@@ -16,6 +16,11 @@ Module Program
         runner.OnExecutionComplete =
             Sub(info)
                 Console.WriteLine("{0} passed, {1} failed", info.TotalTests - info.TestsFailed - info.TestsSkipped, info.TestsFailed)
+                ' Forms the tests let go are finalized while the display is still open.
+                Ui.Run(Sub()
+                           GC.Collect()
+                           GC.WaitForPendingFinalizers()
+                       End Sub)
                 Environment.Exit(If(info.TestsFailed = 0 AndAlso info.TotalTests > 0, 0, 1))
             End Sub
 
