@@ -8,6 +8,14 @@ Imports Xunit.Runners
 ''' </summary>
 Module Program
 
+    ''' <summary>
+    ''' Ends the process at once: at a normal exit Mono finalizes the forms left over and can throw
+    ''' once the display connection is closed.
+    ''' </summary>
+    <Runtime.InteropServices.DllImport("libc", EntryPoint:="_exit")>
+    Private Sub ExitNow(code As Integer)
+    End Sub
+
     Function Main() As Integer
 
         Dim runner As AssemblyRunner = AssemblyRunner.WithoutAppDomain(GetType(Program).Assembly.Location)
@@ -16,12 +24,7 @@ Module Program
         runner.OnExecutionComplete =
             Sub(info)
                 Console.WriteLine("{0} passed, {1} failed", info.TotalTests - info.TestsFailed - info.TestsSkipped, info.TestsFailed)
-                ' Forms the tests let go are finalized while the display is still open.
-                Ui.Run(Sub()
-                           GC.Collect()
-                           GC.WaitForPendingFinalizers()
-                       End Sub)
-                Environment.Exit(If(info.TestsFailed = 0 AndAlso info.TotalTests > 0, 0, 1))
+                ExitNow(If(info.TestsFailed = 0 AndAlso info.TotalTests > 0, 0, 1))
             End Sub
 
         Dim startTests As EventHandler = Nothing
