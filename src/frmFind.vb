@@ -5,29 +5,29 @@ Public Class frmFind
 
     Private Sub FindNextButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindNextButton.Click
 
-        FindNext()
+        FindNext(FindTextBox.Text)
 
     End Sub
 
     ''' <summary>
-    ''' Selects the next occurrence of the word after the current selection; when there is none, a
-    ''' message box says so.
+    ''' Selects the next occurrence of word after the current selection of Form1.RTB; when there is
+    ''' none, a message box says so.
     ''' </summary>
-    Protected Sub FindNext()
+    Friend Shared Sub FindNext(ByVal word As String)
 
         Dim box As RichTextBox = Form1.RTB
         Dim found As Integer = -1
 
-        If FindTextBox.Text <> "" Then
-            found = box.Find(FindTextBox.Text, box.SelectionStart + box.SelectionLength, RichTextBoxFinds.None)
+        If word <> "" Then
+            found = box.Find(word, box.SelectionStart + box.SelectionLength, RichTextBoxFinds.None)
 
         End If
 
         If found < 0 Then
-            MessageBox.Show("Cannot find """ & FindTextBox.Text & """.", Me.Text)
+            MessageBox.Show("Cannot find """ & word & """.", "Find")
 
         Else
-            box.Select(found, FindTextBox.Text.Length)
+            box.Select(found, word.Length)
 
         End If
 

@@ -3,6 +3,12 @@
 ''' </summary>
 Public Class frmReplace
 
+    Private Sub FindNextButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindNextButton.Click
+
+        frmFind.FindNext(FindTextBox.Text)
+
+    End Sub
+
     'Replace the selected occurrence, then find the next
     Private Sub ReplaceButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReplaceButton.Click
 
@@ -13,7 +19,7 @@ Public Class frmReplace
 
         End If
 
-        FindNext()
+        frmFind.FindNext(FindTextBox.Text)
 
     End Sub
 
