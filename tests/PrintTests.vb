@@ -3,7 +3,7 @@ Public Class PrintTests
 
     ''' <summary>Pages of text in an untitled tab: the button saves them first, then opens Form2.</summary>
     Private Function OpenForm2(button As String, message As String) As VeldaZa.Form2
-        Type(Ui.Pages())
+        Type(String.Join(vbLf, PageLines))
         Dim said As New List(Of String)
         Click(button, Press("OK", said), FileName(NewPath("pages.txt")))
         Assert.Equal({message}, said)
@@ -43,7 +43,7 @@ Public Class PrintTests
         [Do](AddressOf form2.PrintButton.PerformClick, Press("OK"))
         Dim pdf As String = WaitFor(Function() If(Directory.Exists(printed), Directory.GetFiles(printed).Except(before).FirstOrDefault(), Nothing), "the printed PDF")
         Dim text As String = WaitFor(Function() PdfText(pdf), "the PDF to be written")
-        Assert.Equal(Enumerable.Range(1, 150).Select(Function(i) "line " & i), text.Split({vbLf, vbFormFeed}, StringSplitOptions.RemoveEmptyEntries))
+        Assert.Equal(PageLines, text.Split({vbLf, vbFormFeed}, StringSplitOptions.RemoveEmptyEntries))
         Assert.True(text.Count(Function(c) c = vbFormFeed) >= 2)
     End Sub
 
@@ -63,10 +63,10 @@ Public Class PdfTests
     <Fact>
     Sub ConvertWritesTheTextOnPagesInOrder()
         Dim pdf As String = NewPath("out.pdf")
-        Type(Ui.Pages())
+        Type(String.Join(vbLf, PageLines))
         Click("PDFButton", FileName(pdf))
         Dim text As String = PrintTests.PdfText(pdf)
-        Assert.Equal(Enumerable.Range(1, 150).Select(Function(i) "line " & i), text.Split({vbLf, vbFormFeed}, StringSplitOptions.RemoveEmptyEntries).Select(Function(line) line.Trim()))
+        Assert.Equal(PageLines, text.Split({vbLf, vbFormFeed}, StringSplitOptions.RemoveEmptyEntries).Select(Function(line) line.Trim()))
         Assert.True(text.Count(Function(c) c = vbFormFeed) >= 2)
     End Sub
 

@@ -121,9 +121,7 @@ Module Ui
     End Function
 
     ''' <summary>Lines "line 1" to "line 150": several pages of text.</summary>
-    Function Pages() As String
-        Return String.Join(vbLf, Enumerable.Range(1, 150).Select(Function(i) "line " & i))
-    End Function
+    Friend ReadOnly PageLines As String() = Enumerable.Range(1, 150).Select(Function(i) "line " & i).ToArray()
 
 End Module
 
