@@ -10,6 +10,10 @@ Namespace C1.C1Pdf
         Private document As PdfDocument
         Private graphics As XGraphics
 
+        ' The text of the last RTF drawn: a document is drawn page by page from the same RTF.
+        Private lastRtf As String
+        Private lastText As String
+
         Public Sub New()
             Clear()
         End Sub
@@ -41,11 +45,14 @@ Namespace C1.C1Pdf
         ''' Integer.MaxValue once all is drawn.
         ''' </summary>
         Public Function DrawStringRtf(rtf As String, font As Font, brush As Brush, rc As RectangleF, first As Integer) As Integer
-            Dim text As String
-            Using box As New RichTextBox
-                box.Rtf = rtf
-                text = box.Text
-            End Using
+            If Not String.Equals(rtf, lastRtf) Then
+                Using box As New RichTextBox
+                    box.Rtf = rtf
+                    lastText = box.Text
+                End Using
+                lastRtf = rtf
+            End If
+            Dim text As String = lastText
             Dim pdfFont As New XFont(font.Name, font.SizeInPoints, CType(font.Style, XFontStyle))
             Dim pdfBrush As New XSolidBrush(XColor.FromArgb(CType(brush, SolidBrush).Color.ToArgb()))
             Dim lineHeight As Double = pdfFont.GetHeight()
