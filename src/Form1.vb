@@ -287,8 +287,9 @@ Public Class Form1
 
         End If
 
-        ' With no path, the next Save goes to Save As.
+        ' With no path, here or on the tab, the next Save goes to Save As.
         currentFile = ""
+        TabControl1.SelectedTab.ToolTipText = ""
 
 
     End Sub
@@ -435,6 +436,7 @@ Public Class Form1
             Case ".RTF"                                         'If File is an RTF
                 ' SaveFile with only a path writes rich text format.
                 RTB.SaveFile(currentFile)
+                RTB.Modified = False
 
             Case Else 'All Other Files
 
@@ -514,9 +516,6 @@ Public Class Form1
 
         ElseIf SaveFileDialog1.FileName = "SaveFileDialog1" Then
 
-            Exit Sub
-
-        ElseIf SaveFileDialog1.FileName = currentFile Then
             Exit Sub
 
         End If
@@ -720,12 +719,11 @@ Public Class Form1
             Dim currentFont As System.Drawing.Font = RTB.SelectionFont
             Dim newFontStyle As System.Drawing.FontStyle
 
-            ' The new style is only Bold or Regular, so any italic or underline on the selection
-            ' is replaced. Bold plus Italic becomes Regular.
+            ' Bold is turned on or off; italic and underline on the selection stay.
             If RTB.SelectionFont.Bold = True Then
-                newFontStyle = FontStyle.Regular
+                newFontStyle = currentFont.Style And Not FontStyle.Bold
             Else
-                newFontStyle = FontStyle.Bold
+                newFontStyle = currentFont.Style Or FontStyle.Bold
             End If
 
             RTB.SelectionFont = New Font(currentFont.FontFamily, _
@@ -743,10 +741,10 @@ Public Class Form1
             Dim newFontStyle As System.Drawing.FontStyle
 
             If RTB.SelectionFont.Italic = True Then
-                newFontStyle = FontStyle.Regular
+                newFontStyle = currentFont.Style And Not FontStyle.Italic
 
             Else
-                newFontStyle = FontStyle.Italic
+                newFontStyle = currentFont.Style Or FontStyle.Italic
 
             End If
 
@@ -777,10 +775,10 @@ Public Class Form1
             Dim newFontStyle As System.Drawing.FontStyle
 
             If RTB.SelectionFont.Underline = True Then
-                newFontStyle = FontStyle.Regular
+                newFontStyle = currentFont.Style And Not FontStyle.Underline
 
             Else
-                newFontStyle = FontStyle.Underline
+                newFontStyle = currentFont.Style Or FontStyle.Underline
 
             End If
 

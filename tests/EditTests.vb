@@ -39,17 +39,19 @@ Public Class EditTests
     End Sub
 
     <Fact>
-    Sub BoldItalicUnderlineSetOneStyleAndRemoveUnderlineClearsIt()
+    Sub BoldItalicUnderlineToggleTheirStyleAndRemoveUnderlineClearsAll()
         Type("text")
         Run(Sub() RTB.SelectAll())
         Dim style As Func(Of FontStyle) = Function() [Get](Function() RTB.SelectionFont.Style)
         Click("BoldRibbonButton4")
         Assert.Equal(FontStyle.Bold, style())
-        Click("BoldRibbonButton4")
-        Assert.Equal(FontStyle.Regular, style())
         Click("ItalicRibbonButton5")
+        Assert.Equal(FontStyle.Bold Or FontStyle.Italic, style())
+        Click("BoldRibbonButton4")
         Assert.Equal(FontStyle.Italic, style())
         Click("UnderRibbonButton6")
+        Assert.Equal(FontStyle.Italic Or FontStyle.Underline, style())
+        Click("ItalicRibbonButton5")
         Assert.Equal(FontStyle.Underline, style())
         Click("RemoveURibbonButton7")
         Assert.Equal(FontStyle.Regular, style())

@@ -47,6 +47,29 @@ Public Class FileTests
         Assert.StartsWith("{\rtf", saved)
         Assert.Contains("\b", saved)
         Assert.Equal(file, [Get](Function() Window.TabControl1.SelectedTab.ToolTipText))
+        Type(" again")
+        Click("SaveAsRibbonButton2", FileName(file), Press("OK"))
+        Assert.Contains("again", IO.File.ReadAllText(file))
+        Type(" saved")
+        Click("SaveRibbonButton2")
+        Assert.Contains("saved", IO.File.ReadAllText(file))
+        Assert.False([Get](Function() RTB.Modified))
+    End Sub
+
+    <Fact>
+    Sub NewOnASavedTabSavesToANewFileEvenAfterSwitchingTabs()
+        Dim old As String = NewPath("old.txt"), file As String = NewPath("new.txt")
+        Type("old")
+        Click("SaveAsRibbonButton2", FileName(old))
+        Click("NewRibbonButton2")
+        Type("new")
+        Run(Sub()
+                Window.TabControl1.SelectedIndex = 0
+                Window.TabControl1.SelectedIndex = Window.TabControl1.TabCount - 1
+            End Sub)
+        Click("SaveRibbonButton2", FileName(file))
+        Assert.Equal("old", IO.File.ReadAllText(old))
+        Assert.Equal("new", IO.File.ReadAllText(file))
     End Sub
 
     <Fact>

@@ -86,11 +86,14 @@ Module Ui
                End Sub
     End Function
 
-    ''' <summary>Types a path into a file dialog's name box and clicks its Save or Open button.</summary>
+    ''' <summary>
+    ''' Types a path into a file dialog's name box and clicks its Save or Open button once this
+    ''' answer has returned, so that an overwrite prompt it opens can take the next answer.
+    ''' </summary>
     Function FileName(path As String) As Action(Of Form)
         Return Sub(dialog)
                    Find(Of ComboBox)(dialog, Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                   Find(Of Button)(dialog, Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                   dialog.BeginInvoke(New Action(AddressOf Find(Of Button)(dialog, Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick))
                End Sub
     End Function
 
