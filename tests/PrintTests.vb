@@ -75,7 +75,7 @@ Public Class PdfTests
         Dim pdf As String = NewPath("out.pdf")
         Type("text")
         Click("PDFButton", Sub(dialog)
-                               Find(Of ComboBox)(dialog, Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = pdf
+                               NameBox(dialog).Text = pdf
                                Press("Cancel")(dialog)
                            End Sub)
         Assert.False(File.Exists(pdf))

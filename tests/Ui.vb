@@ -92,9 +92,14 @@ Module Ui
     ''' </summary>
     Function FileName(path As String) As Action(Of Form)
         Return Sub(dialog)
-                   Find(Of ComboBox)(dialog, Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   NameBox(dialog).Text = path
                    dialog.BeginInvoke(New Action(AddressOf Find(Of Button)(dialog, Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick))
                End Sub
+    End Function
+
+    ''' <summary>A file dialog's file name box.</summary>
+    Function NameBox(dialog As Form) As ComboBox
+        Return Find(Of ComboBox)(dialog, Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
     End Function
 
     ''' <summary>Clicks a colour dialog's first colour that is not white, then OK; picked gets it.</summary>
