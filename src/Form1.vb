@@ -262,10 +262,10 @@ Public Class Form1
 #Region "File Menu Process Code"
 
 
-#Region "New2  Sub"
+#Region "New Sub"
 
     'Clear textBox and set current file to none
-    Private Sub New2RibbonButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewRibbonButton2.Click
+    Private Sub NewRibbonButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewRibbonButton2.Click
 
         Dim Selection As Integer
 
