@@ -273,8 +273,8 @@ Public Class Form1
 
             Selection = MessageBox.Show("The current document has not been saved, would you like to continue without saving?", "Unsaved Document", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-            ' 6 is DialogResult.Yes, meaning the user chose to continue without saving.
-            If Selection = 6 Then
+            ' Yes means the user chose to continue without saving.
+            If Selection = Windows.Forms.DialogResult.Yes Then
                 RTB.Clear()
 
             Else
@@ -302,8 +302,8 @@ Public Class Form1
         If RTB.Modified = True Then
             Selection = MessageBox.Show("The current document has not been saved, would you like to continue without saving?", "Unsaved Document", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-            ' 7 is DialogResult.No, meaning the user chose not to discard the changes.
-            If Selection = 7 Then
+            ' No means the user chose not to discard the changes.
+            If Selection = Windows.Forms.DialogResult.No Then
 
                 Exit Sub
 
@@ -598,7 +598,7 @@ Public Class Form1
         If RTB.Modified = True Then
             Selection = MessageBox.Show("The current document has not been saved, would you like to continue without saving?", "Unsaved Document", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-            If Selection = 7 Then
+            If Selection = Windows.Forms.DialogResult.No Then
                 Exit Sub
 
             End If
