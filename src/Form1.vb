@@ -426,7 +426,6 @@ Public Class Form1
         'Check file extension
         'Select file extension based load and save requirments
         Dim File_Ext As String
-        Dim Temp As String
         Dim strString As String
         File_Ext = IO.Path.GetExtension(currentFile)
         File_Ext = File_Ext.ToUpper
@@ -455,7 +454,6 @@ Public Class Form1
 
 
                 ''Return new line and carrage return sequenc
-                Temp = currentFile
                 ' This second pass turns each LF into CR LF so the file uses Windows line endings.
                 ' For example, "a" LF "b" becomes "a" CR LF "b".
                 ReadFile = New StreamReader(currentFile)
@@ -476,7 +474,7 @@ Public Class Form1
         End Select
 
         Dim AggregateFilePath As String
-        AggregateFilePath = currentFile.ToString()
+        AggregateFilePath = currentFile
 
         ChangeSelection = AggregateFilePath.LastIndexOf("\")
         ChangeSelection = ChangeSelection + 1
@@ -525,7 +523,6 @@ Public Class Form1
         'Select file extension based load and save requirments
         Dim File_Ext As String
         Dim strString As String
-        Dim temp As String
         File_Ext = IO.Path.GetExtension(SaveFileDialog1.FileName)
         File_Ext = File_Ext.ToUpper
 
@@ -555,7 +552,6 @@ Public Class Form1
 
 
                 ''Return new line and carrage return sequenc
-                temp = SaveFileDialog1.FileName
                 ReadFile = New StreamReader(SaveFileDialog1.FileName)
                 strString = ReadFile.ReadToEnd
                 strString = Replace(strString, vbLf, vbCrLf)
@@ -580,7 +576,7 @@ Public Class Form1
         RTB.Modified = False
 
         Dim AggregateFilePath As String
-        AggregateFilePath = currentFile.ToString()
+        AggregateFilePath = currentFile
 
         ChangeSelection = AggregateFilePath.LastIndexOf("\")
         ChangeSelection = ChangeSelection + 1
