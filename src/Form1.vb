@@ -151,7 +151,7 @@ Public Class Form1
 
         Dim Pos As Integer
         Dim Path As String
-        Dim Path2 As String
+        Dim FileName As String
         Dim File_Ext As String
 
         ' An empty command line leaves just the blank first tab.
@@ -174,7 +174,7 @@ Public Class Form1
                 MsgBox(ex)
             End Try
 
-            Path2 = Path
+            FileName = Path
             ' Upper-casing lets .rtf and .RTF reach the same case.
             File_Ext = File_Ext.ToUpper
 
@@ -190,7 +190,7 @@ Public Class Form1
 
                     'Load file text only to rich text box
                     LoadFile = New StreamReader(Path)
-                    Path2 = Path
+                    FileName = Path
                     RTB.Text = LoadFile.ReadToEnd
                     LoadFile.Close()
                     LoadFile = Nothing
@@ -204,12 +204,12 @@ Public Class Form1
             RTB.Modified = False
 
             'Change the navigation system to remove the org path info
-            Pos = Path2.LastIndexOf("\")
+            Pos = FileName.LastIndexOf("\")
             Pos = Pos + 1
-            Path2 = Path2.Remove(0, Pos)
+            FileName = FileName.Remove(0, Pos)
 
             'Set the tab name
-            TabControl1.SelectedTab.Text = Path2
+            TabControl1.SelectedTab.Text = FileName
 
             'Apply the pathway to the tool tip
             TabControl1.SelectedTab.ToolTipText = Path
@@ -414,7 +414,7 @@ Public Class Form1
 
     Private Sub SaveRibbonButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveRibbonButton2.Click
 
-        Dim ChangeSelection As Integer
+        Dim Pos As Integer
 
         ' A tab still titled "Untitled" is treated as never saved, even if a path is known.
         If currentFile = "" Or TabControl1.SelectedTab.Text = "Untitled" Or currentFile = Nothing Then
@@ -473,14 +473,14 @@ Public Class Form1
 
         End Select
 
-        Dim AggregateFilePath As String
-        AggregateFilePath = currentFile
+        Dim FileName As String
+        FileName = currentFile
 
-        ChangeSelection = AggregateFilePath.LastIndexOf("\")
-        ChangeSelection = ChangeSelection + 1
-        AggregateFilePath = AggregateFilePath.Remove(0, ChangeSelection)
+        Pos = FileName.LastIndexOf("\")
+        Pos = Pos + 1
+        FileName = FileName.Remove(0, Pos)
 
-        TabControl1.SelectedTab.Text = AggregateFilePath
+        TabControl1.SelectedTab.Text = FileName
 
     End Sub
 
@@ -489,7 +489,7 @@ Public Class Form1
 #Region "Save As Sub"
     Private Sub SaveAsRibbonButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsRibbonButton2.Click
 
-        Dim ChangeSelection As Integer
+        Dim Pos As Integer
         'Filter open and save dialog
         SaveFileDialog1.Title = "Save File"
         SaveFileDialog1.DefaultExt = "rtf"
@@ -575,14 +575,14 @@ Public Class Form1
         TabControl1.SelectedTab.ToolTipText = currentFile
         RTB.Modified = False
 
-        Dim AggregateFilePath As String
-        AggregateFilePath = currentFile
+        Dim FileName As String
+        FileName = currentFile
 
-        ChangeSelection = AggregateFilePath.LastIndexOf("\")
-        ChangeSelection = ChangeSelection + 1
-        AggregateFilePath = AggregateFilePath.Remove(0, ChangeSelection)
+        Pos = FileName.LastIndexOf("\")
+        Pos = Pos + 1
+        FileName = FileName.Remove(0, Pos)
 
-        TabControl1.SelectedTab.Text = AggregateFilePath
+        TabControl1.SelectedTab.Text = FileName
 
     End Sub
 
