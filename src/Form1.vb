@@ -925,7 +925,7 @@ Public Class Form1
 
         ' draw the text across the page
         Dim start As DateTime = DateTime.Now
-        Dim clones As Integer = Integer.Parse("1")
+        Dim clones As Integer = 1
         Dim rcs(0 To clones - 1) As RectangleF
 
         ' get rectangles 72 points (one inch margin) from the edges of the page
